@@ -45,7 +45,7 @@ Public Class Eto
         End If
 
         Dim intYear, intKan, intShi As Integer
-        Dim strKan, strShi As String
+        Dim strKanji, strYomi As String
 
         intYear = 0
 
@@ -66,62 +66,62 @@ Public Class Eto
         If intKan < 0 Then intKan = intKan + 10
         If intShi < 0 Then intShi = intShi + 12
 
-        strKan = Nothing
-        strShi = Nothing
+        strKanji = Nothing
+        strYomi = Nothing
 
         ' Remainder 0 of 10 is 庚 and remainder 4 of 12 is 子. For example, 2020 gives 0 and 4,
         ' which is 庚子.
         Select Case intKan
             Case 0
-                strKan = "庚" : strShi = "かのえ"
+                strKanji = "庚" : strYomi = "かのえ"
             Case 1
-                strKan = "辛" : strShi = "かのと"
+                strKanji = "辛" : strYomi = "かのと"
             Case 2
-                strKan = "壬" : strShi = "みずのえ"
+                strKanji = "壬" : strYomi = "みずのえ"
             Case 3
-                strKan = "癸" : strShi = "みずのと"
+                strKanji = "癸" : strYomi = "みずのと"
             Case 4
-                strKan = "甲" : strShi = "きのえ"
+                strKanji = "甲" : strYomi = "きのえ"
             Case 5
-                strKan = "乙" : strShi = "きのと"
+                strKanji = "乙" : strYomi = "きのと"
             Case 6
-                strKan = "丙" : strShi = "ひのえ"
+                strKanji = "丙" : strYomi = "ひのえ"
             Case 7
-                strKan = "丁" : strShi = "ひのと"
+                strKanji = "丁" : strYomi = "ひのと"
             Case 8
-                strKan = "戊" : strShi = "つちのえ"
+                strKanji = "戊" : strYomi = "つちのえ"
             Case 9
-                strKan = "己" : strShi = "つちのと"
+                strKanji = "己" : strYomi = "つちのと"
         End Select
 
         Select Case intShi
             Case 0
-                strKan = strKan & "申" : strShi = strShi & "さる"
+                strKanji = strKanji & "申" : strYomi = strYomi & "さる"
             Case 1
-                strKan = strKan & "酉" : strShi = strShi & "とり"
+                strKanji = strKanji & "酉" : strYomi = strYomi & "とり"
             Case 2
-                strKan = strKan & "戌" : strShi = strShi & "いぬ"
+                strKanji = strKanji & "戌" : strYomi = strYomi & "いぬ"
             Case 3
-                strKan = strKan & "亥" : strShi = strShi & "い"
+                strKanji = strKanji & "亥" : strYomi = strYomi & "い"
             Case 4
-                strKan = strKan & "子" : strShi = strShi & "ね"
+                strKanji = strKanji & "子" : strYomi = strYomi & "ね"
             Case 5
-                strKan = strKan & "丑" : strShi = strShi & "うし"
+                strKanji = strKanji & "丑" : strYomi = strYomi & "うし"
             Case 6
-                strKan = strKan & "寅" : strShi = strShi & "とら"
+                strKanji = strKanji & "寅" : strYomi = strYomi & "とら"
             Case 7
-                strKan = strKan & "卯" : strShi = strShi & "う"
+                strKanji = strKanji & "卯" : strYomi = strYomi & "う"
             Case 8
-                strKan = strKan & "辰" : strShi = strShi & "たつ"
+                strKanji = strKanji & "辰" : strYomi = strYomi & "たつ"
             Case 9
-                strKan = strKan & "巳" : strShi = strShi & "み"
+                strKanji = strKanji & "巳" : strYomi = strYomi & "み"
             Case 10
-                strKan = strKan & "午" : strShi = strShi & "うま"
+                strKanji = strKanji & "午" : strYomi = strYomi & "うま"
             Case 11
-                strKan = strKan & "未" : strShi = strShi & "ひつじ"
+                strKanji = strKanji & "未" : strYomi = strYomi & "ひつじ"
         End Select
 
-        txtResultEto.Text = strKan & "（" & strShi & "）"
+        txtResultEto.Text = strKanji & "（" & strYomi & "）"
 
 
     End Sub
